@@ -1,3 +1,55 @@
+Module Module1
+    ' The game's shared state, read and written by every form and by save.hozon and rood.yomikomi.
+    ' The starting map is the one Form1.Designer.vb draws: the head shop on tile 6, houses, a police
+    ' box, a fire station, a clinic and the village office on tile 36, every other tile a lot (16).
+    Public aikon() As Integer = {0, 6, 16, 16, 16, 16, 1, 16, 6, 6, 16, 16, 9, 16, 11, 16, 16, 16, 16,
+        16, 16, 16, 16, 6, 16, 16, 16, 16, 6, 16, 16, 6, 16, 10, 16, 16, 15}
+    ' Residents per tile, each built tile with its kind's number from juunin.
+    Public ninzu() As Integer = {0, 5, 0, 0, 0, 0, 0, 0, 5, 5, 0, 0, 2, 0, 2, 0, 0, 0, 0,
+        0, 0, 0, 0, 5, 0, 0, 0, 0, 5, 0, 0, 5, 0, 2, 0, 0, 10}
+    ' Residents by building code 6 to 15: house, housing estate, school, police box, clinic, fire
+    ' station, landmark, company, factory, village office.
+    Public juunin() As Integer = {0, 0, 0, 0, 0, 0, 5, 20, 10, 2, 2, 2, 1, 10, 10, 10}
+    Public namae As String = ""
+    Public namaeflg As Integer
+    Public kane As Integer = 500000
+    Public hito, soukyaku, kassei, bousai, tian, eisei, kankou As Integer
+    Public nen As Integer = 1
+    Public tuki As Integer = 1
+    Public picClick, picDown, btnDown As Integer
+    Public kukakuhito, kukakumise, Suri, Iuri, Zuri, Duri, Yuri As Integer
+    Public ev, evhou, eveninki, evecan As Integer
+    Public misekazu, minkakazu, dantikazu, gakkokazu, kobankazu, sinryojokazu, shouboukazu As Integer
+    Public kouenkazu, kaishakazu, koujoukazu, murakazu As Integer
+    ' Per shop, slots 1 to 5.
+    Public tenpo(5), tv(5), rd(5), dm(5), tvhou(5), rdhou(5), dmhou(5) As Integer
+    Public Skazu(5), Ikazu(5), Zkazu(5), Dkazu(5), Ykazu(5) As Integer
+    Public Smise(5), Imise(5), Zmise(5), Dmise(5), Ymise(5) As Integer
+    Public urimise(5), zenmise(5), kyakumise(5), ninkimise(5), zengetu(5) As Integer
+    Public urine() As Integer = {0, 1, 1, 1, 1, 1}
+    Public baika() As Decimal = {0, 1.2D, 1.2D, 1.2D, 1.2D, 1.2D}
+    ' Unit costs of food, clothing, goods, electrical and medicine; frmMise sets them on opening.
+    Public Stanka As Decimal = 100
+    Public Itanka As Decimal = 200
+    Public Ztanka As Decimal = 200
+    Public Dtanka As Decimal = 500
+    Public Ytanka As Decimal = 300
+    ' Invite prices, set by frmyuuti.
+    Public minkatati, dantitati, gakkotati, kobantati, sinryojotati, shouboutati As Decimal
+    Public kouentati, kaishatati, koujoutati As Decimal
+
+    ''' <summary>
+    ''' Puts the building of frmyuuti's button btnDown (1 to 9) on tile picDown: code btnDown + 5,
+    ''' its image and its residents. The callers raise the building counts.
+    ''' </summary>
+    Public Sub mapreset()
+        Dim gazou() As String = {"minka", "danti", "gakko", "koban", "sinryojo", "shoubou", "kouen", "kaisha", "koujou"}
+        aikon(picDown) = btnDown + 5
+        ninzu(picDown) = juunin(aikon(picDown))
+        CType(form1.Controls("PictureBox" & picDown), PictureBox).Image = My.Resources.ResourceManager.GetObject(gazou(btnDown - 1))
+    End Sub
+End Module
+
 Public Class getuji
     ''' <summary>
     ''' Monthly step. It reads the building counts that mapload.map sets, so the map must be loaded
@@ -256,6 +308,8 @@ Public Class mapload
         Dim idx As Integer
         ' Starts at 1, so tile 0 is neither drawn nor counted here.
         For idx = 1 To lstPicBox.Count - 1
+            ' Mono would otherwise draw tiles 7 to 36 under the background PictureBox0.
+            lstPicBox(idx).BringToFront()
             ' Codes 1 to 5 are branches 1 to 5, which share one image. Each sets its tenpo flag to
             ' 1, and this loop never sets one back to 0.
             If aikon(idx) = 1 Then

@@ -23,6 +23,9 @@ Partial Class frmHoukoku
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmHoukoku))
+        Me.components = New System.ComponentModel.Container
+        Me.treO = New System.Windows.Forms.Timer(Me.components)
+        Me.treT = New System.Windows.Forms.Timer(Me.components)
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Button1 = New System.Windows.Forms.Button
@@ -76,4 +79,6 @@ Partial Class frmHoukoku
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents treO As System.Windows.Forms.Timer
+    Friend WithEvents treT As System.Windows.Forms.Timer
 End Class

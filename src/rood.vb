@@ -190,7 +190,7 @@ Public Class rood
         sr1.Close()														'ファイル閉じる
         ' Called only after the whole file is read and closed, so no field still holds its
         ' pre-load value during the redraw.
-        Call map()														'画面の書き換え
+        Call mapload.map()														'画面の書き換え
 
         form1.GroupBox1.Text = namae										'画面上の市長名に新しい市長名を入れる
         ' After a load buttons 1 to 3 are always disabled and 4 to 6 enabled, whatever their
