@@ -44,9 +44,9 @@ Public Class RuleTests
                    ev = 1
                    eveninki = 101
                    hito = 10
-                   ninkimise(1) = 30
+                   ninkimise(1) = 70
                    uriage.utiwake()
-                   Assert.Equal({33, 30, 33, 0, 0}, {kyakumise(1), kankou, soukyaku, ev, urimise(1)})
+                   Assert.Equal({77, 70, 77, 0, 0}, {kyakumise(1), kankou, soukyaku, ev, urimise(1)})
 
                    hito = 0
                    ninkimise(1) = 120
