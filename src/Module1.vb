@@ -4,12 +4,10 @@ Module Module1
     ' box, a fire station, a clinic and the village office on tile 36, every other tile a lot (16).
     Public aikon() As Integer = {0, 6, 16, 16, 16, 16, 1, 16, 6, 6, 16, 16, 9, 16, 11, 16, 16, 16, 16,
         16, 16, 16, 16, 6, 16, 16, 16, 16, 6, 16, 16, 6, 16, 10, 16, 16, 15}
-    ' Residents per tile, each built tile with its kind's number from juunin.
+    ' Residents per tile: each built tile has its kind's number as mapreset gives it, the village
+    ' office 10.
     Public ninzu() As Integer = {0, 5, 0, 0, 0, 0, 0, 0, 5, 5, 0, 0, 2, 0, 2, 0, 0, 0, 0,
         0, 0, 0, 0, 5, 0, 0, 0, 0, 5, 0, 0, 5, 0, 2, 0, 0, 10}
-    ' Residents by building code 6 to 15: house, housing estate, school, police box, clinic, fire
-    ' station, landmark, company, factory, village office.
-    Public juunin() As Integer = {0, 0, 0, 0, 0, 0, 5, 20, 10, 2, 2, 2, 1, 10, 10, 10}
     Public namae As String = ""
     Public namaeflg As Integer
     Public kane As Integer = 500000
@@ -44,8 +42,9 @@ Module Module1
     ''' </summary>
     Public Sub mapreset()
         Dim gazou() As String = {"minka", "danti", "gakko", "koban", "sinryojo", "shoubou", "kouen", "kaisha", "koujou"}
+        Dim juunin() As Integer = {5, 20, 10, 2, 2, 2, 1, 10, 10}
         aikon(picDown) = btnDown + 5
-        ninzu(picDown) = juunin(aikon(picDown))
+        ninzu(picDown) = juunin(btnDown - 1)
         CType(form1.Controls("PictureBox" & picDown), PictureBox).Image = My.Resources.ResourceManager.GetObject(gazou(btnDown - 1))
     End Sub
 End Module

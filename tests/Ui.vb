@@ -89,6 +89,7 @@ Friend Module Ui
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The game's default form instances, its My.Forms.</summary>
     Public Function Game() As WindowsApplication11.My.MyProject.MyForms
         Return WindowsApplication11.My.MyProject.Forms
     End Function
@@ -100,6 +101,7 @@ Friend Module Ui
     Private Sub Answer(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
+                ' Mono's message box keeps its text in msgbox_text.
                 Dim t = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Shown.Add(f.Text & ": " & If(t?.GetValue(f), ""))
                 Dim wanted = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
