@@ -18,10 +18,20 @@ Public Class JobTests
                    Assert.Equal("総人口：46人", f.lbljinkou.Text)
                    Assert.Equal("活性：1", f.lblkassei.Text)
                End Sub)
+        Ui.Until(Function() OnScreen(Ui.Game.form1.PictureBox36) = Color.FromArgb(0, 170, 170))
+        Ui.Run(Sub() Assert.Equal(Color.FromArgb(0, 170, 170), OnScreen(Ui.Game.form1.PictureBox36)))
         Ui.ShopName = ""
         Ui.NewGame()
         Ui.Run(Sub() Assert.Equal("F商店", Ui.Game.form1.GroupBox1.Text))
     End Sub
+
+    ''' <summary>The colour the screen shows at the middle of a tile.</summary>
+    Private Shared Function OnScreen(tile As PictureBox) As Color
+        Using b As New Bitmap(1, 1), g = Graphics.FromImage(b)
+            g.CopyFromScreen(tile.PointToScreen(New Point(16, 16)), Point.Empty, New Size(1, 1))
+            Return Color.FromArgb(b.GetPixel(0, 0).ToArgb())
+        End Using
+    End Function
 
     <Fact>
     Public Sub SelectTile()
