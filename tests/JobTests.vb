@@ -275,9 +275,9 @@ Public Class JobTests
 
     <Fact>
     Public Sub SaveAndLoad()
-        Ui.NewGame()
+        Dim folder = Ui.Directory()
+        Ui.NewGame(folder)
         Ui.Run(Sub()
-                   Dim f = Ui.Game.form1
                    namae = "村の店"
                    kane = 123456
                    nen = 3
@@ -288,25 +288,19 @@ Public Class JobTests
                    baika(1) = 1.5D
                    Smise(1) = 42
                    zengetu(5) = 777
-                   f.Button4.PerformClick()
+                   Ui.Game.form1.Button4.PerformClick()
                    Assert.Equal(214, IO.File.ReadAllLines("map.dat", Text.Encoding.GetEncoding("shift_jis")).Length)
-                   namae = ""
-                   kane = 1
-                   nen = 1
-                   tuki = 1
-                   evecan = 0
-                   aikon(2) = 16
-                   ninzu(2) = 0
-                   baika(1) = 1
-                   Smise(1) = 0
-                   zengetu(5) = 0
+               End Sub)
+        Ui.NewGame(folder)
+        Ui.Run(Sub()
+                   Dim f = Ui.Game.form1
                    f.Button5.PerformClick()
                    Assert.Equal({"村の店", "村の店"}, {namae, f.GroupBox1.Text})
                    Assert.Equal({123456, 3, 7, 1, 13, 10, 42, 777}, {kane, nen, tuki, evecan, aikon(2), ninzu(2), Smise(1), zengetu(5)})
                    Assert.Equal(1.5D, baika(1))
                    Assert.Equal({"3年目 7月", "総人口：56人"}, {f.lblJikan.Text, f.lbljinkou.Text})
                    Assert.Equal(1, kaishakazu)
-                   Assert.Equal(CType(WindowsApplication11.My.Resources.kaisha, Bitmap).GetPixel(0, 0), CType(f.PictureBox2.Image, Bitmap).GetPixel(0, 0))
+                   Assert.Equal(WindowsApplication11.My.Resources.kaisha.GetPixel(0, 0), CType(f.PictureBox2.Image, Bitmap).GetPixel(0, 0))
                    Assert.Equal("セーブ: 読み込みました", Ui.Shown.Last())
                End Sub)
     End Sub
