@@ -46,11 +46,14 @@ Public Class frmHoukoku
     ''' </summary>
     Public tosi As Integer
     Public getu As Integer
+    ''' <summary>
+    ''' One generator for Load, kasai and goutou: generators made in the same moment share their
+    ''' time-based seed and would draw the same numbers.
+    ''' </summary>
+    Private Shared rnd As New Random()
     Private Sub frmHoukoku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         '変数定義
-
-        Dim rnd As New Random()
 
         Dim tvkei(5) As Decimal
         Dim rdkei(5) As Decimal
@@ -386,7 +389,6 @@ Public Class frmHoukoku
 ''' no report line. Population and activity are recomputed either way.
 ''' </summary>
 Public Sub kasai()
-        Dim rnd As New Random()
         Dim bun As Integer
 
         ' The list index equals the PictureBox number, so gametan(bun) is tile bun.
@@ -430,8 +432,8 @@ Public Sub kasai()
         gametan.Add(form1.PictureBox36)
 
         Dim i As Integer
-        ' Next(1, 36) returns 1 to 35.
-        bun = rnd.Next(1, 36) '乱数の取得
+        ' Next(1, 37) returns 1 to 36, every tile.
+        bun = rnd.Next(1, 37) '乱数の取得
 
         Select Case aikon(bun)
             Case 6
@@ -556,7 +558,6 @@ Public Sub kasai()
 ''' </summary>
 Public Sub goutou()
 
-        Dim rnd As New Random()
         Dim s1honten As Integer
         Dim s2gouten As Integer
         Dim s3gouten As Integer

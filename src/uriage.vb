@@ -5,13 +5,18 @@
 Public Class uriage
 
     ''' <summary>
+    ''' One generator for utiwake and every sisetu call: generators made in the same moment share
+    ''' their time-based seed and would draw the same numbers.
+    ''' </summary>
+    Private Shared rnd As System.Random = New System.Random()
+
+    ''' <summary>
     ''' Runs one turn: the visitor draw, the event bonus, then for each open shop the facility
     ''' sales, ordinary sales, revenue, funds and change from last turn. Later steps read counts
     ''' written by earlier ones, so the order matters.
     ''' </summary>
     Public Shared Sub utiwake()
 
-        Dim rnd As System.Random = New System.Random()
         Dim rand As Integer
         Dim komuru As Decimal
         komuru = 0D
@@ -551,7 +556,6 @@ Public Class uriage
     ''' </summary>
     Public Shared Sub sisetu()
         Dim Phase4 As Integer
-        Dim rnd As System.Random = New System.Random()
         Dim rsu, rII, rZZ, rDD, rYY As Integer
         ' Each pass tries each item that still has stock. Next(1, 121) yields 1 to 120, so the
         ' chance is ninkimise/120: 30 gives 25%, and any value of 120 or more always succeeds.
