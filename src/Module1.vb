@@ -35,6 +35,9 @@ Module Module1
     ' Invite prices, set by frmyuuti.
     Public minkatati, dantitati, gakkotati, kobantati, sinryojotati, shouboutati As Decimal
     Public kouentati, kaishatati, koujoutati As Decimal
+    ' One generator for the whole month end (getuji.shori, uriage, frmHoukoku): generators made in
+    ' the same moment share their time-based seed and would draw the same numbers.
+    Public rnd As New Random()
 
     ''' <summary>
     ''' Puts the building of frmyuuti's button btnDown (1 to 9) on tile picDown: code btnDown + 5,
@@ -56,7 +59,6 @@ Public Class getuji
     ''' activity, sales, the money cap and the calendar.
     ''' </summary>
     Public Shared Sub shori()
-        Dim rnd As New Random
         Dim kyunjin As Integer
         Dim kyunri As Integer
         Dim kyuninsiki As Integer

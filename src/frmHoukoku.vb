@@ -46,11 +46,6 @@ Public Class frmHoukoku
     ''' </summary>
     Public tosi As Integer
     Public getu As Integer
-    ''' <summary>
-    ''' One generator for Load, kasai and goutou: generators made in the same moment share their
-    ''' time-based seed and would draw the same numbers.
-    ''' </summary>
-    Private Shared rnd As New Random()
     Private Sub frmHoukoku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         '変数定義

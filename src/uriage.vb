@@ -5,12 +5,6 @@
 Public Class uriage
 
     ''' <summary>
-    ''' One generator for utiwake and every sisetu call: generators made in the same moment share
-    ''' their time-based seed and would draw the same numbers.
-    ''' </summary>
-    Private Shared rnd As System.Random = New System.Random()
-
-    ''' <summary>
     ''' Runs one turn: the visitor draw, the event bonus, then for each open shop the facility
     ''' sales, ordinary sales, revenue, funds and change from last turn. Later steps read counts
     ''' written by earlier ones, so the order matters.
