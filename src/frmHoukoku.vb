@@ -50,11 +50,11 @@ Public Class frmHoukoku
 
         '変数定義
 
-        Dim tvkei(5) As Decimal
-        Dim rdkei(5) As Decimal
-        Dim dmkei(5) As Decimal
-        Dim hkei(5) As Decimal
-        Dim ynkei(5) As Decimal
+        Dim Skei(5) As Decimal
+        Dim Ikei(5) As Decimal
+        Dim Zkei(5) As Decimal
+        Dim Dkei(5) As Decimal
+        Dim Ykei(5) As Decimal
 
         Dim keihi As Integer
         Dim uriage As Integer
@@ -76,23 +76,23 @@ Public Class frmHoukoku
         '維持費関連
         Dim fTotal As Integer = 0
         For L = 1 To 5
-            ' Ad upkeep is count times unit price times 0.01, floored, for each shop and medium.
+            ' Stock upkeep is count times unit cost times 0.01, floored, for each shop and item.
             ' For example, 3 times 1500 gives 45.
-            tvkei(L) = (Smise(L) * Stanka) * 0.01
-            tvkei(L) = Math.Floor(tvkei(L))
-            rdkei(L) = (Imise(L) * Itanka) * 0.01
-            rdkei(L) = Math.Floor(rdkei(L))
-            dmkei(L) = (Zmise(L) * Ztanka) * 0.01
-            dmkei(L) = Math.Floor(dmkei(L))
-            hkei(L) = (Dmise(L) * Dtanka) * 0.01
-            hkei(L) = Math.Floor(hkei(L))
-            ynkei(L) = (Ymise(L) * Ytanka) * 0.01
-            ynkei(L) = Math.Floor(ynkei(L))
-            fTotal = fTotal + tvkei(L) + rdkei(L) + dmkei(L) + hkei(L) + ynkei(L)
+            Skei(L) = (Smise(L) * Stanka) * 0.01
+            Skei(L) = Math.Floor(Skei(L))
+            Ikei(L) = (Imise(L) * Itanka) * 0.01
+            Ikei(L) = Math.Floor(Ikei(L))
+            Zkei(L) = (Zmise(L) * Ztanka) * 0.01
+            Zkei(L) = Math.Floor(Zkei(L))
+            Dkei(L) = (Dmise(L) * Dtanka) * 0.01
+            Dkei(L) = Math.Floor(Dkei(L))
+            Ykei(L) = (Ymise(L) * Ytanka) * 0.01
+            Ykei(L) = Math.Floor(Ykei(L))
+            fTotal = fTotal + Skei(L) + Ikei(L) + Zkei(L) + Dkei(L) + Ykei(L)
         Next
 
-        ' 5000 per shop, plus ad upkeep, plus the shops' popularity. For example, 2 shops, fTotal
-        ' 45 and popularity 40+30 give 10115.
+        ' 5000 per shop, plus stock upkeep, plus the shops' popularity. For example, 2 shops,
+        ' fTotal 45 and popularity 40+30 give 10115.
         keihi = misekazu * 5000 + fTotal + ninkimise(1) + ninkimise(2) + ninkimise(3) + ninkimise(4) + ninkimise(5)
 
         ' Upkeep is deducted before robberies, so the bankruptcy check sees both.
