@@ -59,8 +59,8 @@ Public Class frmHoukoku
         Dim keihi As Integer
         Dim uriage As Integer
         Dim L As Integer
-        Dim gouten As Integer
-        Dim minka As Integer
+        Dim misebangou As Integer
+        Dim ransuu As Integer
         Dim i As Integer
         Dim hassei As Integer
 
@@ -195,69 +195,67 @@ Public Class frmHoukoku
             ' Next(0, 101) returns 0 to 100, so "< 30" is 30 out of 101. Each band of 10 lowers
             ' the chance by 5. At 50 or more there is no roll, and at most one fire happens per
             ' month.
-            minka = rnd.Next(0, 101)
-            If minka < 30 Then
+            ransuu = rnd.Next(0, 101)
+            If ransuu < 30 Then
                 Call kasai()
             End If
         ElseIf bousai < 20 Then
-            minka = rnd.Next(0, 101)
-            If minka < 25 Then
+            ransuu = rnd.Next(0, 101)
+            If ransuu < 25 Then
                 Call kasai()
             End If
         ElseIf bousai < 30 Then
-            minka = rnd.Next(0, 101)
-            If minka < 20 Then
+            ransuu = rnd.Next(0, 101)
+            If ransuu < 20 Then
                 Call kasai()
             End If
         ElseIf bousai < 40 Then
-            minka = rnd.Next(0, 101)
-            If minka < 15 Then
+            ransuu = rnd.Next(0, 101)
+            If ransuu < 15 Then
                 Call kasai()
             End If
         ElseIf bousai < 50 Then
-            minka = rnd.Next(0, 101)
-            If minka < 10 Then
+            ransuu = rnd.Next(0, 101)
+            If ransuu < 10 Then
                 Call kasai()
             End If
         End If
 
 
         '強盗処理
-        For gouten = 1 To 5
+        For misebangou = 1 To 5
             ' Each open shop rolls separately, so several robberies can happen in one month. The
             ' urimise > 0 check keeps goutou's Next(1, urimise) valid, because min may not exceed
             ' max.
-            If tenpo(gouten) = 1 And urimise(gouten) > 0 Then
+            If tenpo(misebangou) = 1 And urimise(misebangou) > 0 Then
                 If tian < 10 Then
-                    minka = rnd.Next(0, 101)
-                    If minka < 30 Then
-                        ' The loop variable is a local that shadows the field, so Me. is needed
-                        ' for goutou to see the shop number.
-                        Me.gouten = gouten
+                    ransuu = rnd.Next(0, 101)
+                    If ransuu < 30 Then
+                        gouten = misebangou
                         Call goutou()
                     End If
                 ElseIf tian < 20 Then
-                    minka = rnd.Next(0, 101)
-                    If minka < 25 Then
-                        Me.gouten = gouten
+                    ransuu = rnd.Next(0, 101)
+                    If ransuu < 25 Then
+                        gouten = misebangou
                         Call goutou()
                     End If
                 ElseIf tian < 30 Then
-                    minka = rnd.Next(0, 101)
-                    If minka < 20 Then
-                        Me.gouten = gouten
+                    ransuu = rnd.Next(0, 101)
+                    If ransuu < 20 Then
+                        gouten = misebangou
                         Call goutou()
                     End If
                 ElseIf tian < 40 Then
-                    minka = rnd.Next(0, 101)
-                    If minka < 15 Then
-                        Me.gouten = gouten
+                    ransuu = rnd.Next(0, 101)
+                    If ransuu < 15 Then
+                        gouten = misebangou
                         Call goutou()
                     End If
                 ElseIf tian < 50 Then
-                    minka = rnd.Next(0, 101)
-                    If minka < 10 Then
-                        Me.gouten = gouten
+                    ransuu = rnd.Next(0, 101)
+                    If ransuu < 10 Then
+                        gouten = misebangou
                         Call goutou()
                     End If
                 End If
