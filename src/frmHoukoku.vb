@@ -490,18 +490,18 @@ Public Sub kasai()
         '活性度算出
         Dim L As Integer
         Dim dhito As Decimal
-        Dim dkouensamari As Decimal
         Dim dninkisamari As Decimal
-        Dim ddosu As Decimal
         Dim dsaigaisamari As Decimal
+        Dim dtiansamari As Decimal
+        Dim deiseisamari As Decimal
 
         kassei = 0
         ' Nothing assigned to a Decimal is 0.
         dhito = Nothing
-        dkouensamari = Nothing
         dninkisamari = Nothing
-        ddosu = Nothing
         dsaigaisamari = Nothing
+        dtiansamari = Nothing
+        deiseisamari = Nothing
 
         ' Example: kouenkazu 2, 5 shops (+5), hito 95 (+3), ninkimise 40,30,25,0,0 (+9), bousai 45
         ' (+4), tian 60 (+6), eisei 62 (+6). With no bonus, because bousai is under 60, the total
@@ -514,24 +514,24 @@ Public Sub kasai()
         kassei += dhito
         '各店の人気から得られる分
         For L = 1 To 5
-            dkouensamari = ninkimise(L) / 10
-            dkouensamari = Math.Floor(dkouensamari)
-            kassei += dkouensamari
+            dninkisamari = ninkimise(L) / 10
+            dninkisamari = Math.Floor(dninkisamari)
+            kassei += dninkisamari
         Next
         '防災から得られる数値
-        dninkisamari = bousai / 10
-        dninkisamari = Math.Floor(dninkisamari)
-        kassei += dninkisamari
-
-        '治安から得られる数値
-        ddosu = tian / 10
-        ddosu = Math.Floor(ddosu)
-        kassei += ddosu
-
-        '衛生から得られる数値
-        dsaigaisamari = eisei / 10
+        dsaigaisamari = bousai / 10
         dsaigaisamari = Math.Floor(dsaigaisamari)
         kassei += dsaigaisamari
+
+        '治安から得られる数値
+        dtiansamari = tian / 10
+        dtiansamari = Math.Floor(dtiansamari)
+        kassei += dtiansamari
+
+        '衛生から得られる数値
+        deiseisamari = eisei / 10
+        deiseisamari = Math.Floor(deiseisamari)
+        kassei += deiseisamari
 
         '安全・治安・衛生が60以上なら地域活性化加算
         If bousai >= 60 And tian >= 60 And eisei >= 60 Then kassei += 5
@@ -614,18 +614,18 @@ Public Sub byouki()
 
         '活性度算出
         Dim dhito As Decimal
-        Dim dkouensamari As Decimal
         Dim dninkisamari As Decimal
-        Dim ddosu As Decimal
         Dim dsaigaisamari As Decimal
+        Dim dtiansamari As Decimal
+        Dim deiseisamari As Decimal
         Dim L As Integer
 
         kassei = 0
         dhito = Nothing
-        dkouensamari = Nothing
         dninkisamari = Nothing
-        ddosu = Nothing
         dsaigaisamari = Nothing
+        dtiansamari = Nothing
+        deiseisamari = Nothing
 
         kassei += kouenkazu '公園加算
         If misekazu = 5 Then kassei += 5 '5店加算
@@ -635,24 +635,24 @@ Public Sub byouki()
         kassei += dhito
         '各店の人気から得られる分
         For L = 1 To 5
-            dkouensamari = ninkimise(L) / 10
-            dkouensamari = Math.Floor(dkouensamari)
-            kassei += dkouensamari
+            dninkisamari = ninkimise(L) / 10
+            dninkisamari = Math.Floor(dninkisamari)
+            kassei += dninkisamari
         Next
         '防災から得られる数値
-        dninkisamari = bousai / 10
-        dninkisamari = Math.Floor(dninkisamari)
-        kassei += dninkisamari
-
-        '治安から得られる数値
-        ddosu = tian / 10
-        ddosu = Math.Floor(ddosu)
-        kassei += ddosu
-
-        '衛生から得られる数値
-        dsaigaisamari = eisei / 10
+        dsaigaisamari = bousai / 10
         dsaigaisamari = Math.Floor(dsaigaisamari)
         kassei += dsaigaisamari
+
+        '治安から得られる数値
+        dtiansamari = tian / 10
+        dtiansamari = Math.Floor(dtiansamari)
+        kassei += dtiansamari
+
+        '衛生から得られる数値
+        deiseisamari = eisei / 10
+        deiseisamari = Math.Floor(deiseisamari)
+        kassei += deiseisamari
 
         '安全・治安・衛生が60以上なら地域活性化加算
         If bousai >= 60 And tian >= 60 And eisei >= 60 Then kassei += 5
