@@ -1,9 +1,9 @@
 Public Class form1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim kei As Decimal
-        Dim kanya As Decimal
-        Dim kabyo As Decimal
-        Dim kari As Decimal
+        Dim tiankeisann As Decimal
+        Dim keisann As Decimal
+        Dim ninkikeisann As Decimal
+        Dim bousaikeisann As Decimal
 
         ' Called before any of the global values below are read or shown.
         Call mapload.map()
@@ -29,10 +29,10 @@ Public Class form1
         Next
 
         kassei = 0
-        kanya = 0
-        kabyo = 0
-        kari = 0
-        kei = 0
+        keisann = 0
+        ninkikeisann = 0
+        bousaikeisann = 0
+        tiankeisann = 0
 
         ' The activity score is a sum of whole-number parts, capped at 100 at the end. The sum is:
         ' park count, plus 5 when all five shops exist, plus floor(population / 30), plus
@@ -44,29 +44,30 @@ Public Class form1
         End If
 
         ' Example: 95 residents gives floor(3.17) = 3 points.
-        kanya = hito / 30
-        kanya = Math.Floor(kanya)
-        kassei = kassei + kanya
+        keisann = hito / 30
+        keisann = Math.Floor(keisann)
+        kassei = kassei + keisann
 
         ' Shops 1 to 5 are read whether or not they are built.
-        For kanei As Integer = 1 To 5
-            kabyo = ninkimise(kanei) / 10
-            kabyo = Math.Floor(kabyo)
-            kassei = kassei + kabyo
+        For tenpocount As Integer = 1 To 5
+            ninkikeisann = ninkimise(tenpocount) / 10
+            ninkikeisann = Math.Floor(ninkikeisann)
+            kassei = kassei + ninkikeisann
         Next
 
-        kari = bousai / 10
-        kari = Math.Floor(kari)
-        kassei = kassei + kari
+        bousaikeisann = bousai / 10
+        bousaikeisann = Math.Floor(bousaikeisann)
+        kassei = kassei + bousaikeisann
 
-        kei = tian / 10
-        kei = Math.Floor(kei)
-        kassei = kassei + kei
+        tiankeisann = tian / 10
+        tiankeisann = Math.Floor(tiankeisann)
+        kassei = kassei + tiankeisann
 
-        ' kanya is reused here for the hygiene part. Its population value was already added above.
-        kanya = eisei / 10
-        kanya = Math.Floor(kanya)
-        kassei = kassei + kanya
+        ' keisann is reused here for the hygiene part. Its population value was already added
+        ' above.
+        keisann = eisei / 10
+        keisann = Math.Floor(keisann)
+        kassei = kassei + keisann
 
         ' And is not short-circuited here, but all three operands are plain comparisons, so the
         ' result is the same.
