@@ -66,8 +66,8 @@ Public Class getuji
         Dim tianawayama As Integer
         Dim eiseikawayama As Integer
         Dim bousaikawayama As Integer
-        Dim kassei1 As Decimal
-        Dim minka As Decimal
+        Dim jinkoukeisann As Decimal
+        Dim ninkikeisann As Decimal
         Dim bousaikeisann As Decimal
         Dim tiankeisann As Decimal
         Dim eiseikeisann As Decimal
@@ -87,7 +87,7 @@ Public Class getuji
                     rd(meicount) = 0
                 End If
                 If dm(meicount) = 1 Then
-                    kyuninsiki = rnd.Next(1, +5 + 1)
+                    kyuninsiki = rnd.Next(1, 5 + 1)
                     ninkimise(meicount) = ninkimise(meicount) + kyuninsiki
                     dm(meicount) = 0
                 End If
@@ -95,16 +95,16 @@ Public Class getuji
                 ' outside 0 to 3 cause no drop.
                 Select Case urine(meicount)
                     Case 0
-                        kyumin = rnd.Next(0, +5 + 1)
+                        kyumin = rnd.Next(0, 5 + 1)
                         ninkimise(meicount) = ninkimise(meicount) - kyumin
                     Case 1
-                        kyumin = rnd.Next(0, +10 + 1)
+                        kyumin = rnd.Next(0, 10 + 1)
                         ninkimise(meicount) = ninkimise(meicount) - kyumin
                     Case 2
-                        kyumin = rnd.Next(0, +15 + 1)
+                        kyumin = rnd.Next(0, 15 + 1)
                         ninkimise(meicount) = ninkimise(meicount) - kyumin
                     Case 3
-                        kyumin = rnd.Next(0, +20 + 1)
+                        kyumin = rnd.Next(0, 20 + 1)
                         ninkimise(meicount) = ninkimise(meicount) - kyumin
                 End Select
                 ' The clamp runs only after every boost and drop, so a total may pass 100 or go
@@ -173,8 +173,8 @@ Public Class getuji
 
         '活性
         kassei = 0
-        kassei1 = 0
-        minka = 0
+        jinkoukeisann = 0
+        ninkikeisann = 0
         bousaikeisann = 0
         tiankeisann = 0
         eiseikeisann = 0
@@ -186,13 +186,13 @@ Public Class getuji
             kassei = kassei + 5
         End If
 
-        kassei1 = hito / 30
-        kassei1 = Math.Floor(kassei1)
-        kassei = kassei + kassei1
+        jinkoukeisann = hito / 30
+        jinkoukeisann = Math.Floor(jinkoukeisann)
+        kassei = kassei + jinkoukeisann
         For tenpocount = 1 To 5
-            minka = ninkimise(tenpocount) / 10
-            minka = Math.Floor(minka)
-            kassei = kassei + minka
+            ninkikeisann = ninkimise(tenpocount) / 10
+            ninkikeisann = Math.Floor(ninkikeisann)
+            kassei = kassei + ninkikeisann
         Next
         bousaikeisann = bousai / 10
         bousaikeisann = Math.Floor(bousaikeisann)
