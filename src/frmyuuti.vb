@@ -25,44 +25,44 @@ Public Class frmyuuti
         ' 4750, then 4512.5, which floors to 4512. If koujoukazu is zero or less, the loop does
         ' not run and the base prices stay.
         For n = 1 To koujoukazu
-            minkaSage = Convert.ToDouble(minkatati) * 0.05
+            minkaSage = minkatati * 0.05
             minkatati = minkatati - minkaSage
             minkatati = Math.Floor(minkatati)
 
 
             'dantitatiの0.05倍をdantitatiから引く
             'その小数点を削る
-            dantiSage = Convert.ToDouble(dantitati) * 0.05
+            dantiSage = dantitati * 0.05
             dantitati = dantitati - dantiSage
             dantitati = Math.Floor(dantitati)
 
-            gakkoSage = Convert.ToDouble(gakkotati) * 0.05
+            gakkoSage = gakkotati * 0.05
             gakkotati = gakkotati - gakkoSage
             gakkotati = Math.Floor(gakkotati)
 
-            kobanSage = Convert.ToDouble(kobantati) * 0.05
+            kobanSage = kobantati * 0.05
             kobantati = kobantati - kobanSage
             kobantati = Math.Floor(kobantati)
 
-            sinryojoSage = Convert.ToDouble(sinryojotati) * 0.05
+            sinryojoSage = sinryojotati * 0.05
             sinryojotati = sinryojotati - sinryojoSage
             sinryojotati = Math.Floor(sinryojotati)
 
-            shoubouSage = Convert.ToDouble(shouboutati) * 0.05
+            shoubouSage = shouboutati * 0.05
             shouboutati = shouboutati - shoubouSage
             shouboutati = Math.Floor(shouboutati)
 
             'kouentatiの0.05倍をkouentatiから引く
             'その小数点を削る
-            kouenSage = Convert.ToDouble(kouentati) * 0.05
+            kouenSage = kouentati * 0.05
             kouentati = kouentati - kouenSage
             kouentati = Math.Floor(kouentati)
 
-            kaishaSage = Convert.ToDouble(kaishatati) * 0.05
+            kaishaSage = kaishatati * 0.05
             kaishatati = kaishatati - kaishaSage
             kaishatati = Math.Floor(kaishatati)
 
-            koujouSage = Convert.ToDouble(koujoutati) * 0.05
+            koujouSage = koujoutati * 0.05
             koujoutati = koujoutati - koujouSage
             koujoutati = Math.Floor(koujoutati)
         Next
