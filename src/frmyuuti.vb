@@ -102,7 +102,7 @@ Public Class frmyuuti
         Dim bousaisei As Decimal = 0
         Dim tiansei As Decimal = 0
         Dim eiseisei As Decimal = 0
-        Dim minkasei As Decimal = 0
+        Dim ninkisei As Decimal = 0
 
 
         kassei = kassei + kouenkazu
@@ -121,9 +121,9 @@ Public Class frmyuuti
 
         ' Each of ninkimise(1) to ninkimise(5) adds a tenth, rounded down, for example 37 adds 3.
         For n = 1 To 5
-            minkasei = ninkimise(n) / 10
-            minkasei = Math.Floor(minkasei)
-            kassei = kassei + minkasei
+            ninkisei = ninkimise(n) / 10
+            ninkisei = Math.Floor(ninkisei)
+            kassei = kassei + ninkisei
         Next
 
         bousaisei = bousai / 10
