@@ -132,7 +132,7 @@ Public Class frmTati
         ' send large offers to lower bands.
         If nedan >= tatinoki * 3 Then
             seikou()
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.9 Then
+        ElseIf nedan >= tatinoki * 2.9 Then
             ninki = ninki * 10
             ninki = Math.Floor(ninki)
             r1 = r.Next(1, 101)
@@ -141,7 +141,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.8 Then
+        ElseIf nedan >= tatinoki * 2.8 Then
             ninki = ninki * 9.5
             ninki = Math.Floor(ninki)
             r2 = r.Next(1, 101)
@@ -150,7 +150,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.7 Then
+        ElseIf nedan >= tatinoki * 2.7 Then
             ninki = ninki * 9
             ninki = Math.Floor(ninki)
             r3 = r.Next(1, 101)
@@ -159,7 +159,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.6 Then
+        ElseIf nedan >= tatinoki * 2.6 Then
             ninki = ninki * 8.5
             ninki = Math.Floor(ninki)
             r4 = r.Next(1, 101)
@@ -168,7 +168,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.5 Then
+        ElseIf nedan >= tatinoki * 2.5 Then
             ninki = ninki * 8
             ninki = Math.Floor(ninki)
             r5 = r.Next(1, 101)
@@ -177,7 +177,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.4 Then
+        ElseIf nedan >= tatinoki * 2.4 Then
             ninki = ninki * 7.5
             ninki = Math.Floor(ninki)
             r6 = r.Next(1, 101)
@@ -186,7 +186,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.3 Then
+        ElseIf nedan >= tatinoki * 2.3 Then
             ninki = ninki * 7
             ninki = Math.Floor(ninki)
             r7 = r.Next(1, 101)
@@ -195,7 +195,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.2 Then
+        ElseIf nedan >= tatinoki * 2.2 Then
             ninki = ninki * 6.5
             ninki = Math.Floor(ninki)
             r8 = r.Next(1, 101)
@@ -204,7 +204,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 2.1 Then
+        ElseIf nedan >= tatinoki * 2.1 Then
             ninki = ninki * 6
             ninki = Math.Floor(ninki)
             r9 = r.Next(1, 101)
@@ -222,7 +222,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.9 Then
+        ElseIf nedan >= tatinoki * 1.9 Then
             ninki = ninki * 5
             ninki = Math.Floor(ninki)
             r11 = r.Next(1, 101)
@@ -231,7 +231,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.8 Then
+        ElseIf nedan >= tatinoki * 1.8 Then
             ninki = ninki * 4.5
             ninki = Math.Floor(ninki)
             r12 = r.Next(1, 101)
@@ -240,7 +240,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.7 Then
+        ElseIf nedan >= tatinoki * 1.7 Then
             ninki = ninki * 4
             ninki = Math.Floor(ninki)
             r13 = r.Next(1, 101)
@@ -249,7 +249,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.6 Then
+        ElseIf nedan >= tatinoki * 1.6 Then
             ninki = ninki * 3.5
             ninki = Math.Floor(ninki)
             r14 = r.Next(1, 101)
@@ -258,7 +258,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.5 Then
+        ElseIf nedan >= tatinoki * 1.5 Then
             ninki = ninki * 3
             ninki = Math.Floor(ninki)
             r15 = r.Next(1, 101)
@@ -267,7 +267,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.4 Then
+        ElseIf nedan >= tatinoki * 1.4 Then
             ninki = ninki * 2.5
             ninki = Math.Floor(ninki)
             r16 = r.Next(1, 101)
@@ -276,7 +276,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.3 Then
+        ElseIf nedan >= tatinoki * 1.3 Then
             ninki = ninki * 2
             ninki = Math.Floor(ninki)
             r17 = r.Next(1, 101)
@@ -285,7 +285,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.2 Then
+        ElseIf nedan >= tatinoki * 1.2 Then
             ninki = ninki * 1.5
             ninki = Math.Floor(ninki)
             r18 = r.Next(1, 101)
@@ -294,7 +294,7 @@ Public Class frmTati
             Else
                 sippai()
             End If
-        ElseIf nedan >= Convert.ToDouble(tatinoki) * 1.1 Then
+        ElseIf nedan >= tatinoki * 1.1 Then
             ninki = ninki * 1
             ninki = Math.Floor(ninki)
             r19 = r.Next(1, 101)
