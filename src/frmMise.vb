@@ -54,20 +54,20 @@ Public Class frmMise
         ' kaishakazu and never across openings. Each step is floored, so costs stay whole numbers.
         ' Example: food goes 100 → 95 → 90, since 95 × 0.95 = 90.25 is floored to 90.
         For i As Integer = 1 To kaishakazu
-            Dim de5 As Decimal = (CDbl(Stanka * 0.05))
-            Stanka -= de5
+            Dim Ssage As Decimal = Stanka * 0.05
+            Stanka -= Ssage
             Stanka = Math.Floor(Stanka)
-            Dim de6 As Decimal = (CDbl(Itanka * 0.05))
-            Itanka -= de6
+            Dim Isage As Decimal = Itanka * 0.05
+            Itanka -= Isage
             Itanka = Math.Floor(Itanka)
-            Dim de7 As Decimal = (CDbl(Ztanka * 0.05))
-            Ztanka -= de7
+            Dim Zsage As Decimal = Ztanka * 0.05
+            Ztanka -= Zsage
             Ztanka = Math.Floor(Ztanka)
-            Dim de8 As Decimal = (CDbl(Dtanka * 0.05))
-            Dtanka -= de8
+            Dim Dsage As Decimal = Dtanka * 0.05
+            Dtanka -= Dsage
             Dtanka = Math.Floor(Dtanka)
-            Dim de9 As Decimal = (CDbl(Ytanka * 0.05))
-            Ytanka -= de9
+            Dim Ysage As Decimal = Ytanka * 0.05
+            Ytanka -= Ysage
             Ytanka = Math.Floor(Ytanka)
         Next
 
@@ -142,7 +142,7 @@ Public Class frmMise
         cmbUrine.Items.Add("2.0")
         ' urine(misenum) is used as an index into the four items above, so it must stay within
         ' 0..3 and keep the same order as the cases in cmbUrine_SelectedIndexChanged.
-        cmbUrine.Text = cmbUrine.GetItemText(cmbUrine.Items(CInt(urine(misenum))))
+        cmbUrine.Text = cmbUrine.GetItemText(cmbUrine.Items(urine(misenum)))
 
 
     End Sub
@@ -203,19 +203,19 @@ Public Class frmMise
         If tenpo(misenum) = 1 Then
             ' Stock is bought back at half the current discounted unit cost, floored. Example: 10
             ' food at F$95 gives 10 × 95 × 0.5 = 475.
-            Smodosi = CDbl(Stanka * 0.5 * Smise(misenum))
+            Smodosi = Stanka * 0.5 * Smise(misenum)
             Smodosi = Math.Floor(Smodosi)
 
-            Imodosi = CDbl(Itanka * 0.5 * Imise(misenum))
+            Imodosi = Itanka * 0.5 * Imise(misenum)
             Imodosi = Math.Floor(Imodosi)
 
-            Zmodosi = CDbl(Ztanka * 0.5 * Zmise(misenum))
+            Zmodosi = Ztanka * 0.5 * Zmise(misenum)
             Zmodosi = Math.Floor(Zmodosi)
 
-            Dmodosi = CDbl(Dtanka * 0.5 * Dmise(misenum))
+            Dmodosi = Dtanka * 0.5 * Dmise(misenum)
             Dmodosi = Math.Floor(Dmodosi)
 
-            Ymodosi = CDbl(Ytanka * 0.5 * Ymise(misenum))
+            Ymodosi = Ytanka * 0.5 * Ymise(misenum)
             Ymodosi = Math.Floor(Ymodosi)
 
             ' The price is the five stock refunds plus a fixed F$100000. With no stock, the offer
@@ -491,9 +491,7 @@ Public Class frmMise
     ''' </summary>
     Private Sub cmbUrine_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbUrine.SelectedIndexChanged
 
-        Dim seaha As String
-        seaha = cmbUrine.Text
-        Select Case seaha
+        Select Case cmbUrine.Text
             Case "1.0"
                 urine(misenum) = 0
                 baika(misenum) = 1
