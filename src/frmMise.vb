@@ -294,8 +294,8 @@ Public Class frmMise
     Private Sub btnSsiire_Click(sender As Object, e As EventArgs) Handles btnSsiire.Click
         Dim sisan As Integer = 0
 
-        Dim sdao As Integer = CInt(nudSsiire.Value)
-        Dim sKe As Decimal = sdao * Stanka
+        Dim skosuu As Integer = CInt(nudSsiire.Value)
+        Dim sKe As Decimal = skosuu * Stanka
         ' The unit cost was floored on load, so this conversion loses nothing.
         sisan = CInt(sKe)
 
@@ -305,7 +305,7 @@ Public Class frmMise
             Else
                 Dim result As DialogResult = MessageBox.Show("仕入値がF$ " & sisan & "になります" & vbNewLine & "食品を仕入れますか？", "確認", MessageBoxButtons.YesNo)
                 If result = DialogResult.Yes Then
-                    Smise(misenum) = Smise(misenum) + sdao
+                    Smise(misenum) = Smise(misenum) + skosuu
                     lblSzaiko.Text = "食品： " & Smise(misenum)
                     kane = kane - sisan
                     form1.lblkane.Text = "資金：F$" & kane
@@ -320,8 +320,8 @@ Public Class frmMise
     Private Sub btnIsiire_Click(sender As Object, e As EventArgs) Handles btnIsiire.Click
         Dim isiire As Integer = 0
 
-        Dim idao As Integer = CInt(nudIsiire.Value)
-        Dim iKe As Decimal = idao * Itanka
+        Dim ikosuu As Integer = CInt(nudIsiire.Value)
+        Dim iKe As Decimal = ikosuu * Itanka
         isiire = CInt(iKe)
 
         If isiire <> 0 Then
@@ -331,7 +331,7 @@ Public Class frmMise
             Else
                 Dim result As DialogResult = MessageBox.Show("仕入値がF$" & isiire & "になります" & vbNewLine & "衣類を仕入れますか？", "確認", MessageBoxButtons.YesNo)
                 If result = DialogResult.Yes Then
-                    Imise(misenum) = Imise(misenum) + idao
+                    Imise(misenum) = Imise(misenum) + ikosuu
 
                     lblIzaiko.Text = "衣類： " & Imise(misenum)
                     kane = kane - isiire
@@ -348,8 +348,8 @@ Public Class frmMise
     Private Sub btnZsiire_Click(sender As Object, e As EventArgs) Handles btnZsiire.Click
         Dim zsiire As Integer = 0
 
-        Dim zdao As Integer = CInt(nudZsiire.Value)
-        Dim zKe As Decimal = zdao * Ztanka
+        Dim zkosuu As Integer = CInt(nudZsiire.Value)
+        Dim zKe As Decimal = zkosuu * Ztanka
         zsiire = CInt(zKe)
 
 
@@ -360,7 +360,7 @@ Public Class frmMise
                 Dim result As DialogResult = MessageBox.Show("仕入値がF$" & zsiire & "になります" & vbNewLine & "雑貨を仕入れますか？", "確認", MessageBoxButtons.YesNo)
                 If result = DialogResult.Yes Then
 
-                    Zmise(misenum) = Zmise(misenum) + zdao
+                    Zmise(misenum) = Zmise(misenum) + zkosuu
                     lblZzaiko.Text = "雑貨： " & Zmise(misenum)
                     kane = kane - zsiire
                     form1.lblkane.Text = "資金：F$" & kane
@@ -376,8 +376,8 @@ Public Class frmMise
     Private Sub btnDsiire_Click(sender As Object, e As EventArgs) Handles btnDsiire.Click
         Dim dsiire As Integer = 0
 
-        Dim ddao As Integer = CInt(nudDsiire.Value)
-        Dim dKe As Decimal = ddao * Dtanka
+        Dim dkosuu As Integer = CInt(nudDsiire.Value)
+        Dim dKe As Decimal = dkosuu * Dtanka
         dsiire = CInt(dKe)
 
 
@@ -389,7 +389,7 @@ Public Class frmMise
                 Dim result As DialogResult = MessageBox.Show("仕入値がF$" & dsiire & "になります" & vbNewLine & "電機を仕入れますか？", "確認", MessageBoxButtons.YesNo)
                 If result = DialogResult.Yes Then
 
-                    Dmise(misenum) = Dmise(misenum) + ddao
+                    Dmise(misenum) = Dmise(misenum) + dkosuu
                     lblDzaiko.Text = "電機： " & Dmise(misenum)
                     kane = kane - dsiire
                     form1.lblkane.Text = "資金：F$" & kane
@@ -404,8 +404,8 @@ Public Class frmMise
     Private Sub btonYsiire_Click(sender As Object, e As EventArgs) Handles btonYsiire.Click
         Dim ysiire As Integer = 0
 
-        Dim ydao As Integer = CInt(nudYsiire.Value)
-        Dim yKe As Decimal = ydao * Ytanka
+        Dim ykosuu As Integer = CInt(nudYsiire.Value)
+        Dim yKe As Decimal = ykosuu * Ytanka
         ysiire = CInt(yKe)
 
 
@@ -417,7 +417,7 @@ Public Class frmMise
                 Dim result As DialogResult = MessageBox.Show("仕入値がF$" & ysiire & "になります" & vbNewLine & "薬品を仕入れますか？", "確認", MessageBoxButtons.YesNo)
                 If result = DialogResult.Yes Then
 
-                    Ymise(misenum) = Ymise(misenum) + ydao
+                    Ymise(misenum) = Ymise(misenum) + ykosuu
                     lblYzaiko.Text = "薬品： " & Ymise(misenum)
                     kane = kane - ysiire
                     form1.lblkane.Text = "資金：F$" & kane
