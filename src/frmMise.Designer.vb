@@ -30,7 +30,7 @@ Partial Class frmMise
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.btonYsiire = New System.Windows.Forms.Button()
+        Me.btnYsiire = New System.Windows.Forms.Button()
         Me.nudYsiire = New System.Windows.Forms.NumericUpDown()
         Me.nudDsiire = New System.Windows.Forms.NumericUpDown()
         Me.lblYtanka = New System.Windows.Forms.Label()
@@ -138,7 +138,7 @@ Partial Class frmMise
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.btonYsiire)
+        Me.GroupBox2.Controls.Add(Me.btnYsiire)
         Me.GroupBox2.Controls.Add(Me.nudYsiire)
         Me.GroupBox2.Controls.Add(Me.nudDsiire)
         Me.GroupBox2.Controls.Add(Me.lblYtanka)
@@ -165,14 +165,14 @@ Partial Class frmMise
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "在庫"
         '
-        'btonYsiire
+        'btnYsiire
         '
-        Me.btonYsiire.Location = New System.Drawing.Point(89, 263)
-        Me.btonYsiire.Name = "btonYsiire"
-        Me.btonYsiire.Size = New System.Drawing.Size(38, 22)
-        Me.btonYsiire.TabIndex = 19
-        Me.btonYsiire.Text = "仕入"
-        Me.btonYsiire.UseVisualStyleBackColor = True
+        Me.btnYsiire.Location = New System.Drawing.Point(89, 263)
+        Me.btnYsiire.Name = "btnYsiire"
+        Me.btnYsiire.Size = New System.Drawing.Size(38, 22)
+        Me.btnYsiire.TabIndex = 19
+        Me.btnYsiire.Text = "仕入"
+        Me.btnYsiire.UseVisualStyleBackColor = True
         '
         'nudYsiire
         '
@@ -498,7 +498,7 @@ Partial Class frmMise
     Friend WithEvents btnEve As System.Windows.Forms.Button
     Friend WithEvents Button10 As System.Windows.Forms.Button
     Friend WithEvents btnMiseuri As System.Windows.Forms.Button
-    Friend WithEvents btonYsiire As System.Windows.Forms.Button
+    Friend WithEvents btnYsiire As System.Windows.Forms.Button
     Friend WithEvents cmbUrine As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -401,7 +401,7 @@ Public Class frmMise
     ''' <summary>
     ''' Same rules as the food purchase, applied to medicine stock and cost.
     ''' </summary>
-    Private Sub btonYsiire_Click(sender As Object, e As EventArgs) Handles btonYsiire.Click
+    Private Sub btnYsiire_Click(sender As Object, e As EventArgs) Handles btnYsiire.Click
         Dim ysiire As Integer = 0
 
         Dim ykosuu As Integer = CInt(nudYsiire.Value)

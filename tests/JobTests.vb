@@ -145,7 +145,7 @@ Public Class JobTests
                    Assert.False(m.btnTv.Enabled)
                    kane = 999
                    m.nudYsiire.Value = 4
-                   m.btonYsiire.PerformClick()
+                   m.btnYsiire.PerformClick()
                    Assert.Equal({0, 999}, {Ymise(1), kane})
                End Sub)
     End Sub
