@@ -11,37 +11,37 @@ Public Class frmRank
         '　戻値　: 戻り値無し
         '-------------------------------------
 
-        Dim hitoRank, kasseiRank, misekazuRank, fukiRank, tianRank, eiseiRank, ninkiRank, kaneRank, kekkaRank As Integer '計算に必要な変数
+        Dim hitoRank, kasseiRank, misekazuRank, bousaiRank, tianRank, eiseiRank, ninkiRank, kaneRank As Integer '計算に必要な変数
         Dim inp As String   'ランキングファイル編集のための文字列
         Dim class1, class2, class3, class4, class5 As Integer   'ランキング用変数
-        hitoRank = hito * 100   '人民得点計算
+        hitoRank = hito * 100   '人口得点計算
         kasseiRank = kassei * 1000  '活性得点計算
-        misekazuRank = misekazu * 500000    '見込み数得点計算
-        fukiRank = bousai * 100 '富貴得点計算
-        tianRank = tian * 100   '天の祝福得点計算
+        misekazuRank = misekazu * 500000    '店舗数得点計算
+        bousaiRank = bousai * 100 '防災得点計算
+        tianRank = tian * 100   '治安得点計算
         eiseiRank = eisei * 100 '衛生得点計算
         ' Only slots 1 to 5 are counted; slot 0 is left out.
         ninkiRank = (ninkimise(1) + ninkimise(2) + ninkimise(3) + ninkimise(4) + ninkimise(5)) * 100    '人気店舗得点計算
         ' The total is held in Integer, so it must stay under 2,147,483,647. Example: misekazu 3
         ' gives 1,500,000 and hito 10 gives 1,000.
-        kaneRank = kane + hitoRank + kasseiRank + misekazuRank + fukiRank + tianRank + eiseiRank + ninkiRank    '金の得点計算を行い、総合得点を導き出す
+        kaneRank = kane + hitoRank + kasseiRank + misekazuRank + bousaiRank + tianRank + eiseiRank + ninkiRank    '金の得点計算を行い、総合得点を導き出す
 
         ' Fails if class.dat is missing; each of its first five lines must convert to an Integer,
         ' since assigning the text to class1–class5 converts it.
-        Dim objStreamWriter As New StreamReader("class.dat", System.Text.Encoding.GetEncoding("shift_jis")) 'ランキングファイルの読み込み
+        Dim objStreamReader As New StreamReader("class.dat", System.Text.Encoding.GetEncoding("shift_jis")) 'ランキングファイルの読み込み
         '上位５位のランキングを読み込む
         inp = ""
-        inp = objStreamWriter.ReadLine()
+        inp = objStreamReader.ReadLine()
         class1 = inp
-        inp = objStreamWriter.ReadLine()
+        inp = objStreamReader.ReadLine()
         class2 = inp
-        inp = objStreamWriter.ReadLine()
+        inp = objStreamReader.ReadLine()
         class3 = inp
-        inp = objStreamWriter.ReadLine()
+        inp = objStreamReader.ReadLine()
         class4 = inp
-        inp = objStreamWriter.ReadLine()
+        inp = objStreamReader.ReadLine()
         class5 = inp
-        objStreamWriter.Close()
+        objStreamReader.Close()
 
         '  Form上にランキングを表示
 
