@@ -894,32 +894,30 @@ Public Class form1
     ''' charged.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        ' This local shadows the global kane, so the player's funds below must be written as
-        ' Module1.kane.
-        Dim kane As New Decimal
+        Dim keihi As Decimal
         Dim koeki As Integer
 
-        kane = 200000
+        keihi = 200000
         For ichi As Integer = 1 To koujoukazu
             ' Decimal times Double is a Double, and storing it in an Integer rounds to the nearest
             ' whole number, with halves going to the even one. At 171475 the 8573.75 rounds to
             ' 8574, so the next cost is 162901.
-            koeki = kane * 0.05
-            kane = kane - koeki
-            kane = Math.Floor(kane)
+            koeki = keihi * 0.05
+            keihi = keihi - koeki
+            keihi = Math.Floor(keihi)
         Next
         ' The five-shop cap is checked before the confirm dialog, so a player at the cap is never
         ' asked to pay.
         If misekazu < 5 Then
-            Dim result As DialogResult = MessageBox.Show("経費がF$" & kane & "かかります" & vbCrLf & "新店舗を建設しますか？", "確認",
+            Dim result As DialogResult = MessageBox.Show("経費がF$" & keihi & "かかります" & vbCrLf & "新店舗を建設しますか？", "確認",
             MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
                 ' Money is only taken when funds cover the whole cost. If funds are short, nothing
                 ' is changed.
-                If CDec(Module1.kane) >= kane Then
-                    Module1.kane = CInt(Module1.kane - kane)
+                If kane >= keihi Then
+                    kane = kane - keihi
                     '経費を計算
-                    lblkane.Text = "資金：F$" & Module1.kane
+                    lblkane.Text = "資金：F$" & kane
                     ' Runs only after the money is taken. It is skipped when the player says No or
                     ' is short of funds.
                     mapMise.misecount()
