@@ -12,8 +12,8 @@ Public Class uriage
     Public Shared Sub utiwake()
 
         Dim rand As Integer
-        Dim komuru As Decimal
-        komuru = 0D
+        Dim hitobun As Decimal
+        hitobun = 0D
 
         ' Totals are reset each turn; soukyaku and kankou are rebuilt in the shop loop.
         soukyaku = 0
@@ -25,7 +25,7 @@ Public Class uriage
         ' kouenkazu is 0. Next(0, kassei) returns 0 to kassei - 1, returns 0 when kassei is 0, and
         ' throws if kassei is negative. For example, kouenkazu 2 and kassei 50 give a total from 0
         ' to 147.
-        For KK = 1 To kouenkazu + 1 Step +1
+        For KK = 1 To kouenkazu + 1 Step 1
             rand = rnd.Next(0, kassei)
             kankou = kankou + rand
         Next
@@ -48,14 +48,14 @@ Public Class uriage
         End If
         '↑イベント
         Dim ruiko As Integer = 0
-        Dim root As Decimal
+        Dim kankoubun As Decimal
 
         ' ruiko keeps the turn total while kankou is rebuilt below as the sum of the floored
         ' shares given to open shops. So kankou can end lower than ruiko.
         ruiko = kankou
         kankou = 0
 
-        For ri = 1 To 5 Step +1
+        For ri = 1 To 5 Step 1
 
             ' Shops with tenpo other than 1 are skipped whole. Their counters, urimise and zenmise
             ' keep earlier values, and they add nothing to kane or soukyaku.
@@ -71,22 +71,22 @@ Public Class uriage
                 urimise(ri) = 0
 
                 kyakumise(ri) = 0
-                root = 0
+                kankoubun = 0
 
                 ' The share is a percentage, floored: ruiko 101 with ninkimise 30 gives 30.3, so
                 ' 30.
-                root = (ruiko * ninkimise(ri)) / 100
+                kankoubun = (ruiko * ninkimise(ri)) / 100
 
-                root = Math.Floor(root)
-                kyakumise(ri) = kyakumise(ri) + root
+                kankoubun = Math.Floor(kankoubun)
+                kyakumise(ri) = kyakumise(ri) + kankoubun
 
-                kankou = kankou + root
+                kankou = kankou + kankoubun
                 ' The hito share is floored the same way and added to this shop's visitors, but
                 ' not to kankou.
-                komuru = (hito * ninkimise(ri)) / 100
+                hitobun = (hito * ninkimise(ri)) / 100
 
-                komuru = Math.Floor(komuru)
-                kyakumise(ri) = kyakumise(ri) + komuru
+                hitobun = Math.Floor(hitobun)
+                kyakumise(ri) = kyakumise(ri) + hitobun
 
                 '' ↑ └出店の客数を算出
 
@@ -549,11 +549,11 @@ Public Class uriage
     ''' per successful draw. These are shared fields, so each caller sets all seven before the call.
     ''' </summary>
     Public Shared Sub sisetu()
-        Dim Phase4 As Integer
+        Dim hitocount As Integer
         Dim rsu, rII, rZZ, rDD, rYY As Integer
         ' Each pass tries each item that still has stock. Next(1, 121) yields 1 to 120, so the
         ' chance is ninkimise/120: 30 gives 25%, and any value of 120 or more always succeeds.
-        For Phase4 = 1 To kukakuhito Step +1
+        For hitocount = 1 To kukakuhito Step 1
 
             If Smise(kukakumise) > 0 Then
 
