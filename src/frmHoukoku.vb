@@ -595,12 +595,12 @@ Public Sub goutou()
 
 Public Sub byouki()
 
-        Dim haltu As Integer
-        For haltu = 1 To 36
+        Dim ichi As Integer
+        For ichi = 1 To 36
             ' Each tile above 1 loses one person, and tiles at 0 or 1 are unchanged, so illness
             ' never empties a tile. With 36 tiles of 5 people, the population drops by 36.
-            If ninzu(haltu) > 1 Then
-                ninzu(haltu) -= 1
+            If ninzu(ichi) > 1 Then
+                ninzu(ichi) -= 1
             End If
         Next
         moji27 = "病気が流行し人口が減少しています" & vbNewLine
