@@ -208,7 +208,7 @@ Public Class rood
 
         For j = 1 To 36
 
-            hito = hito + ninzu(j)												'全てのminzniの合計を人口に入れる
+            hito = hito + ninzu(j)												'全てのninzuの合計を人口に入れる
 
         Next
 
