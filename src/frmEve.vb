@@ -36,11 +36,9 @@ Public Class frmEve
             Dim result As DialogResult
             result = MessageBox.Show("費用がF$2000になります" & vbCrLf & "福引を行いますか？", "確認", MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
-                Dim i As Integer
                 ' Random.Next excludes its upper bound, so the +1 makes the range inclusive: 10 to
                 ' 20.
-                i = r.Next(10, 20 + 1)
-                eveninki = i
+                eveninki = r.Next(10, 20 + 1)
                 kane = kane - 2000
                 form1.lblkane.Text = "資金：F$" & kane
                 ' Each button writes its own number (1 to 6) to both ev and evhou.
@@ -62,9 +60,7 @@ Public Class frmEve
             Dim result As DialogResult
             result = MessageBox.Show("費用がF$3000になります" & vbCrLf & "特売を行いますか？", "確認", MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
-                Dim i As Integer
-                i = r.Next(20, 40 + 1)
-                eveninki = i
+                eveninki = r.Next(20, 40 + 1)
                 kane = kane - 3000
                 form1.lblkane.Text = "資金：F$" & kane
                 ev = 2
@@ -83,9 +79,7 @@ Public Class frmEve
             Dim result As DialogResult
             result = MessageBox.Show("費用がF$8000になります" & vbCrLf & "コンサートを行いますか？", "確認", MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
-                Dim i As Integer
-                i = r.Next(30, 60 + 1)
-                eveninki = i
+                eveninki = r.Next(30, 60 + 1)
                 kane = kane - 8000
                 form1.lblkane.Text = "資金：F$" & kane
                 ev = 3
@@ -104,9 +98,7 @@ Public Class frmEve
             Dim result As DialogResult
             result = MessageBox.Show("費用がF$15000になります" & vbCrLf & "夜市を行いますか？", "確認", MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
-                Dim i As Integer
-                i = r.Next(40, 80 + 1)
-                eveninki = i
+                eveninki = r.Next(40, 80 + 1)
                 kane = kane - 15000
                 form1.lblkane.Text = "資金：F$" & kane
                 ev = 4
@@ -125,9 +117,7 @@ Public Class frmEve
             Dim result As DialogResult
             result = MessageBox.Show("費用がF$20000になります" & vbCrLf & "花火大会を行いますか？", "確認", MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
-                Dim i As Integer
-                i = r.Next(50, 100 + 1)
-                eveninki = i
+                eveninki = r.Next(50, 100 + 1)
                 kane = kane - 20000
                 form1.lblkane.Text = "資金：F$" & kane
                 ev = 5
@@ -146,9 +136,7 @@ Public Class frmEve
             Dim result As DialogResult
             result = MessageBox.Show("費用がF$50000になります" & vbCrLf & "博覧会を行いますか？", "確認", MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
-                Dim i As Integer
-                i = r.Next(100, 200 + 1)
-                eveninki = i
+                eveninki = r.Next(100, 200 + 1)
                 kane = kane - 50000
                 form1.lblkane.Text = "資金：F$" & kane
                 ev = 6
