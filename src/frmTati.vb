@@ -121,8 +121,6 @@ Public Class frmTati
 
     Sub nedankoushou()
         Dim r As New Random()
-        Dim r1, r2, r3, r4, r5, r6, r7, r8, r9, r10 As Integer
-        Dim r11, r12, r13, r14, r15, r16, r17, r18, r19, r20 As Integer
 
 
         ' Mean popularity of the five shops. misekazu must not be zero here.
@@ -135,8 +133,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.9 Then
             ninki = ninki * 10
             ninki = Math.Floor(ninki)
-            r1 = r.Next(1, 101)
-            If r1 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -144,8 +141,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.8 Then
             ninki = ninki * 9.5
             ninki = Math.Floor(ninki)
-            r2 = r.Next(1, 101)
-            If r2 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -153,8 +149,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.7 Then
             ninki = ninki * 9
             ninki = Math.Floor(ninki)
-            r3 = r.Next(1, 101)
-            If r3 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -162,8 +157,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.6 Then
             ninki = ninki * 8.5
             ninki = Math.Floor(ninki)
-            r4 = r.Next(1, 101)
-            If r4 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -171,8 +165,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.5 Then
             ninki = ninki * 8
             ninki = Math.Floor(ninki)
-            r5 = r.Next(1, 101)
-            If r5 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -180,8 +173,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.4 Then
             ninki = ninki * 7.5
             ninki = Math.Floor(ninki)
-            r6 = r.Next(1, 101)
-            If r6 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -189,8 +181,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.3 Then
             ninki = ninki * 7
             ninki = Math.Floor(ninki)
-            r7 = r.Next(1, 101)
-            If r7 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -198,8 +189,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.2 Then
             ninki = ninki * 6.5
             ninki = Math.Floor(ninki)
-            r8 = r.Next(1, 101)
-            If r8 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -207,8 +197,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2.1 Then
             ninki = ninki * 6
             ninki = Math.Floor(ninki)
-            r9 = r.Next(1, 101)
-            If r9 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -216,8 +205,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 2 Then
             ninki = ninki * 5.5
             ninki = Math.Floor(ninki)
-            r10 = r.Next(1, 101)
-            If r10 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -225,8 +213,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.9 Then
             ninki = ninki * 5
             ninki = Math.Floor(ninki)
-            r11 = r.Next(1, 101)
-            If r11 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -234,8 +221,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.8 Then
             ninki = ninki * 4.5
             ninki = Math.Floor(ninki)
-            r12 = r.Next(1, 101)
-            If r12 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -243,8 +229,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.7 Then
             ninki = ninki * 4
             ninki = Math.Floor(ninki)
-            r13 = r.Next(1, 101)
-            If r13 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -252,8 +237,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.6 Then
             ninki = ninki * 3.5
             ninki = Math.Floor(ninki)
-            r14 = r.Next(1, 101)
-            If r14 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -261,8 +245,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.5 Then
             ninki = ninki * 3
             ninki = Math.Floor(ninki)
-            r15 = r.Next(1, 101)
-            If r15 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -270,8 +253,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.4 Then
             ninki = ninki * 2.5
             ninki = Math.Floor(ninki)
-            r16 = r.Next(1, 101)
-            If r16 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -279,8 +261,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.3 Then
             ninki = ninki * 2
             ninki = Math.Floor(ninki)
-            r17 = r.Next(1, 101)
-            If r17 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -288,8 +269,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.2 Then
             ninki = ninki * 1.5
             ninki = Math.Floor(ninki)
-            r18 = r.Next(1, 101)
-            If r18 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -297,8 +277,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki * 1.1 Then
             ninki = ninki * 1
             ninki = Math.Floor(ninki)
-            r19 = r.Next(1, 101)
-            If r19 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
@@ -306,8 +285,7 @@ Public Class frmTati
         ElseIf nedan >= tatinoki Then
             ninki = ninki * 0.5
             ninki = Math.Floor(ninki)
-            r20 = r.Next(1, 101)
-            If r20 <= ninki Then
+            If r.Next(1, 101) <= ninki Then
                 seikou()
             Else
                 sippai()
